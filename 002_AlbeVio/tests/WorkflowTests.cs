@@ -14,14 +14,21 @@ public class WorkflowTests : IDisposable
 {
     private readonly string buckets = Directory.CreateTempSubdirectory().FullName;
     private readonly string content = Path.GetFullPath(Path.Combine(Path.GetDirectoryName(typeof(GetEmailSignature).Assembly.Location), "..", "..", "content"));
+    private readonly string directory = Environment.CurrentDirectory;
 
+    // Each test starts outside the content folder, whatever an earlier one left.
     public WorkflowTests()
     {
         Directory.CreateDirectory(content);
         Environment.SetEnvironmentVariable("UIPATH_STORAGE_BUCKETS", buckets);
+        Environment.CurrentDirectory = buckets;
     }
 
-    public void Dispose() => Directory.Delete(buckets, true);
+    public void Dispose()
+    {
+        Environment.CurrentDirectory = directory;
+        Directory.Delete(buckets, true);
+    }
 
     private void Put(string path, byte[] bytes)
     {
