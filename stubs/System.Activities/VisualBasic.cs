@@ -12,7 +12,7 @@ namespace Microsoft.VisualBasic.Activities
             ExpressionText = expressionText;
         }
 
-        public string ExpressionText { get; set; }
+        public string ExpressionText { get; }
 
         internal override TResult Evaluate(ActivityContext context) => (TResult)CompiledExpressionInvoker.Invoke(context, typeof(TResult), ExpressionText, false);
     }
@@ -24,7 +24,7 @@ namespace Microsoft.VisualBasic.Activities
             ExpressionText = expressionText;
         }
 
-        public string ExpressionText { get; set; }
+        public string ExpressionText { get; }
 
         internal override Location<TResult> Evaluate(ActivityContext context) => (Location<TResult>)CompiledExpressionInvoker.Invoke(context, typeof(TResult), ExpressionText, true);
     }
