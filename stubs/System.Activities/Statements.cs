@@ -78,9 +78,9 @@ namespace System.Activities.Statements
             {
                 Try?.Execute(context);
             }
-            catch (Exception exception) when (Catches.Any(c => c.ExceptionType.IsInstanceOfType(exception)))
+            catch (Exception exception) when (Catches.FirstOrDefault(c => c.ExceptionType.IsInstanceOfType(exception)) is Catch handler)
             {
-                Catches.First(c => c.ExceptionType.IsInstanceOfType(exception)).Execute(context.ForException(exception), exception);
+                handler.Execute(context.ForException(exception));
             }
             finally
             {
@@ -93,7 +93,7 @@ namespace System.Activities.Statements
     {
         internal abstract Type ExceptionType { get; }
 
-        internal abstract void Execute(ActivityContext context, Exception exception);
+        internal abstract void Execute(ActivityContext context);
     }
 
     public sealed class Catch<TException> : Catch where TException : Exception
@@ -102,9 +102,9 @@ namespace System.Activities.Statements
 
         internal override Type ExceptionType => typeof(TException);
 
-        internal override void Execute(ActivityContext context, Exception exception)
+        internal override void Execute(ActivityContext context)
         {
-            context.ScheduleAction(Action, (TException)exception);
+            context.ScheduleAction(Action, (TException)context.Exception);
         }
     }
 
