@@ -650,11 +650,10 @@ Partial Public Class GetEmailSignature_Expressions
                 Return true
             End If
         End If
-        ' Only the exact extension ".html" selects the template file. See __Expr15Get for the
-        ' casing rule.
+        ' Only the extension ".html", in any casing, selects the template file. See __Expr15Get.
         If ((Not (isReference) _
                     AndAlso (type Is GetType(System.Boolean))) _
-                    AndAlso (expressionText = "path.GetExtension(item.FileFullPath) = "".html""")) Then
+                    AndAlso (expressionText = "path.GetExtension(item.FileFullPath).ToLowerInvariant = "".html""")) Then
             If GetEmailSignature_Expressions_TypedDataContext5_ForReadOnly.Validate(locations, true, 0) Then
                 expressionId = 15
                 Return true
@@ -771,7 +770,7 @@ Partial Public Class GetEmailSignature_Expressions
         End If
         If ((Not (isReference) _
                     AndAlso (type Is GetType(System.String))) _
-                    AndAlso (expressionText = "out_AutoSigHtml.Replace(Path.GetFileName(item), NewSrc)")) Then
+                    AndAlso (expressionText = "System.Text.RegularExpressions.Regex.Replace(out_AutoSigHtml, ""(?<![\w.-])""+System.Text.RegularExpressions.Regex.Escape(Path.GetFileName(item)), NewSrc)")) Then
             If GetEmailSignature_Expressions_TypedDataContext7_ForReadOnly.Validate(locations, true, 0) Then
                 expressionId = 29
                 Return true
@@ -2403,8 +2402,10 @@ Partial Public Class GetEmailSignature_Expressions
             Dim _tree As System.Linq.Expressions.Expression(Of System.Func(Of System.Boolean)) = System.Linq.Expressions.Expression.Lambda(Of System.Func(Of System.Boolean))(
                 System.Linq.Expressions.Expression.Equal(
                     System.Linq.Expressions.Expression.[Call](Nothing, GetType(Microsoft.VisualBasic.CompilerServices.Operators).GetMethod("CompareString", System.Reflection.BindingFlags.[Public] Or System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.[Static], Nothing, New System.Type() {GetType(System.String), GetType(System.String), GetType(System.Boolean)}, Nothing), New System.Linq.Expressions.Expression() {
-                        System.Linq.Expressions.Expression.[Call](Nothing, GetType(System.IO.Path).GetMethod("GetExtension", System.Reflection.BindingFlags.[Public] Or System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.[Static], Nothing, New System.Type() {GetType(System.String)}, Nothing), New System.Linq.Expressions.Expression() {
-                            System.Linq.Expressions.Expression.[Property](System.Linq.Expressions.Expression.[Property](System.Linq.Expressions.Expression.Constant(Me, GetType(GetEmailSignature_Expressions_TypedDataContext5_ForReadOnly)), GetType(GetEmailSignature_Expressions_TypedDataContext4_ForReadOnly).GetMethod("get_item", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance, Nothing, New System.Type(-1) {}, Nothing)), GetType(UiPath.Core.Activities.Storage.StorageFileInfo).GetMethod("get_FileFullPath", System.Reflection.BindingFlags.[Public] Or System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance, Nothing, New System.Type(-1) {}, Nothing))}),
+                        System.Linq.Expressions.Expression.[Call](
+                            System.Linq.Expressions.Expression.[Call](Nothing, GetType(System.IO.Path).GetMethod("GetExtension", System.Reflection.BindingFlags.[Public] Or System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.[Static], Nothing, New System.Type() {GetType(System.String)}, Nothing), New System.Linq.Expressions.Expression() {
+                                System.Linq.Expressions.Expression.[Property](System.Linq.Expressions.Expression.[Property](System.Linq.Expressions.Expression.Constant(Me, GetType(GetEmailSignature_Expressions_TypedDataContext5_ForReadOnly)), GetType(GetEmailSignature_Expressions_TypedDataContext4_ForReadOnly).GetMethod("get_item", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance, Nothing, New System.Type(-1) {}, Nothing)), GetType(UiPath.Core.Activities.Storage.StorageFileInfo).GetMethod("get_FileFullPath", System.Reflection.BindingFlags.[Public] Or System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance, Nothing, New System.Type(-1) {}, Nothing))}),
+                            GetType(System.String).GetMethod("ToLowerInvariant", System.Reflection.BindingFlags.[Public] Or System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance, Nothing, New System.Type(-1) {}, Nothing)),
                         System.Linq.Expressions.Expression.Constant(".html", GetType(System.String)),
                         System.Linq.Expressions.Expression.Constant(false, GetType(System.Boolean))}),
                     System.Linq.Expressions.Expression.Constant(0, GetType(System.Int32)),
@@ -2415,13 +2416,13 @@ Partial Public Class GetEmailSignature_Expressions
         End Function
         
         ''' <summary>
-        ''' Case-sensitive: the tree passes False as the text-compare flag to CompareString.
-        ''' "sig.html" matches; "sig.HTML" and "sig.htm" do not. A path with no extension gives ""
-        ''' and does not match.
+        ''' The extension is lower-cased before the binary compare (the tree passes False as the
+        ''' text-compare flag to CompareString): "sig.html" and "sig.HTML" match; "sig.htm" does not.
+        ''' A path with no extension gives "" and does not match.
         ''' </summary>
         <System.Diagnostics.DebuggerHiddenAttribute()>  _
         Public Function __Expr15Get() As System.Boolean
-            Return (System.IO.Path.GetExtension(Me.item.FileFullPath) = ".html")
+            Return (System.IO.Path.GetExtension(Me.item.FileFullPath).ToLowerInvariant = ".html")
         End Function
         
         Public Function ValueType___Expr15Get() As System.Boolean
@@ -2903,27 +2904,29 @@ Partial Public Class GetEmailSignature_Expressions
         
         Friend Function __Expr29GetTree() As System.Linq.Expressions.Expression
             Dim _tree As System.Linq.Expressions.Expression(Of System.Func(Of System.String)) = System.Linq.Expressions.Expression.Lambda(Of System.Func(Of System.String))(
-                System.Linq.Expressions.Expression.[Call](
-                    System.Linq.Expressions.Expression.[Property](System.Linq.Expressions.Expression.Constant(Me, GetType(GetEmailSignature_Expressions_TypedDataContext7_ForReadOnly)), GetType(GetEmailSignature_Expressions_TypedDataContext1_ForReadOnly).GetMethod("get_out_AutoSigHtml", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance, Nothing, New System.Type(-1) {}, Nothing)),
-                    GetType(System.String).GetMethod("Replace", System.Reflection.BindingFlags.[Public] Or System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance, Nothing, New System.Type() {GetType(System.String), GetType(System.String)}, Nothing),
+                System.Linq.Expressions.Expression.[Call](Nothing,
+                    GetType(System.Text.RegularExpressions.Regex).GetMethod("Replace", System.Reflection.BindingFlags.[Public] Or System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.[Static], Nothing, New System.Type() {GetType(System.String), GetType(System.String), GetType(System.String)}, Nothing),
                     New System.Linq.Expressions.Expression() {
-                        System.Linq.Expressions.Expression.[Call](Nothing, GetType(System.IO.Path).GetMethod("GetFileName", System.Reflection.BindingFlags.[Public] Or System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.[Static], Nothing, New System.Type() {GetType(System.String)}, Nothing), New System.Linq.Expressions.Expression() {
-                            System.Linq.Expressions.Expression.[Property](System.Linq.Expressions.Expression.Constant(Me, GetType(GetEmailSignature_Expressions_TypedDataContext7_ForReadOnly)), GetType(GetEmailSignature_Expressions_TypedDataContext6_ForReadOnly).GetMethod("get_item", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance, Nothing, New System.Type(-1) {}, Nothing))}),
+                        System.Linq.Expressions.Expression.[Property](System.Linq.Expressions.Expression.Constant(Me, GetType(GetEmailSignature_Expressions_TypedDataContext7_ForReadOnly)), GetType(GetEmailSignature_Expressions_TypedDataContext1_ForReadOnly).GetMethod("get_out_AutoSigHtml", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance, Nothing, New System.Type(-1) {}, Nothing)),
+                        System.Linq.Expressions.Expression.[Call](Nothing, GetType(System.String).GetMethod("Concat", System.Reflection.BindingFlags.[Public] Or System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.[Static], Nothing, New System.Type() {GetType(System.String), GetType(System.String)}, Nothing), New System.Linq.Expressions.Expression() {
+                            System.Linq.Expressions.Expression.Constant("(?<![\w.-])", GetType(System.String)),
+                            System.Linq.Expressions.Expression.[Call](Nothing, GetType(System.Text.RegularExpressions.Regex).GetMethod("Escape", System.Reflection.BindingFlags.[Public] Or System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.[Static], Nothing, New System.Type() {GetType(System.String)}, Nothing), New System.Linq.Expressions.Expression() {
+                                System.Linq.Expressions.Expression.[Call](Nothing, GetType(System.IO.Path).GetMethod("GetFileName", System.Reflection.BindingFlags.[Public] Or System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.[Static], Nothing, New System.Type() {GetType(System.String)}, Nothing), New System.Linq.Expressions.Expression() {
+                                    System.Linq.Expressions.Expression.[Property](System.Linq.Expressions.Expression.Constant(Me, GetType(GetEmailSignature_Expressions_TypedDataContext7_ForReadOnly)), GetType(GetEmailSignature_Expressions_TypedDataContext6_ForReadOnly).GetMethod("get_item", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance, Nothing, New System.Type(-1) {}, Nothing))})})}),
                         System.Linq.Expressions.Expression.[Property](System.Linq.Expressions.Expression.Constant(Me, GetType(GetEmailSignature_Expressions_TypedDataContext7_ForReadOnly)), GetType(GetEmailSignature_Expressions_TypedDataContext7_ForReadOnly).GetMethod("get_NewSrc", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance, Nothing, New System.Type(-1) {}, Nothing))}),
                 New System.Linq.Expressions.ParameterExpression(-1) {})
             Return MyBase.RewriteExpressionTree(_tree)
         End Function
         
         ''' <summary>
-        ''' Replaces the bare file name, not the path, everywhere it occurs in the HTML. The match
-        ''' is case-sensitive and also hits inside longer text, so "logo.png" is replaced inside
-        ''' "old_logo.png" too. A Nothing out_AutoSigHtml throws NullReferenceException. A path
-        ''' ending in a separator gives an empty name, and Replace rejects an empty old value with
-        ''' ArgumentException.
+        ''' Replaces the bare file name, not the path, wherever it occurs in the HTML and is not
+        ''' preceded by a letter, digit, "_", "." or "-". The match is case-sensitive and does not
+        ''' hit the end of a longer name, so "logo.png" is not replaced inside "old_logo.png".
+        ''' A Nothing out_AutoSigHtml throws ArgumentNullException.
         ''' </summary>
         <System.Diagnostics.DebuggerHiddenAttribute()>  _
         Public Function __Expr29Get() As System.String
-            Return Me.out_AutoSigHtml.Replace(System.IO.Path.GetFileName(Me.item),Me.NewSrc)
+            Return System.Text.RegularExpressions.Regex.Replace(Me.out_AutoSigHtml,"(?<![\w.-])" + System.Text.RegularExpressions.Regex.Escape(System.IO.Path.GetFileName(Me.item)),Me.NewSrc)
         End Function
         
         Public Function ValueType___Expr29Get() As System.String

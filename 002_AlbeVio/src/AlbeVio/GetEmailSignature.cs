@@ -313,7 +313,7 @@ namespace AlbeVio
                                                         }, "DownloadStorageFile_1"),
                                                         (System.Activities.Activity)Init(new System.Activities.Statements.If
                                                         {
-                                                            Condition = new System.Activities.InArgument<System.Boolean>((System.Activities.Activity<System.Boolean>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.Boolean>("path.GetExtension(item.FileFullPath) = \".html\"")),
+                                                            Condition = new System.Activities.InArgument<System.Boolean>((System.Activities.Activity<System.Boolean>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.Boolean>("path.GetExtension(item.FileFullPath).ToLowerInvariant = \".html\"")),
                                                             Then = (System.Activities.Activity)Init(new System.Activities.Statements.Assign
                                                             {
                                                                 To = new System.Activities.OutArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicReference<System.String>("HtmlPath"){ DisplayName = "VisualBasicReference<String>" }),
@@ -398,7 +398,7 @@ namespace AlbeVio
                                                         (System.Activities.Activity)Init(new System.Activities.Statements.Assign
                                                         {
                                                             To = new System.Activities.OutArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicReference<System.String>("out_AutoSigHtml"){ DisplayName = "VisualBasicReference<String>" }),
-                                                            Value = new System.Activities.InArgument<System.String>((System.Activities.Activity<System.String>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("out_AutoSigHtml.Replace(Path.GetFileName(item), NewSrc)")),
+                                                            Value = new System.Activities.InArgument<System.String>((System.Activities.Activity<System.String>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("System.Text.RegularExpressions.Regex.Replace(out_AutoSigHtml, \"(?<![\\w.-])\"+System.Text.RegularExpressions.Regex.Escape(Path.GetFileName(item)), NewSrc)")),
                                                             DisplayName = "Assign"
                                                         }, "Assign_7")
                                                     },
