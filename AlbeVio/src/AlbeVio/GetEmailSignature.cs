@@ -140,7 +140,7 @@ namespace AlbeVio
                                     // Both the save and the switch happen only under this flag. If
                                     // it is off, "AutoSig" and the downloaded paths resolve
                                     // against the process's existing current directory.
-                                    Condition = new System.Activities.InArgument<System.Boolean>((System.Activities.Activity<System.Boolean>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.Boolean>("__AlbeVio.GetEmailSignature__.CompilationFlags.EnableCurrentDirectoryWrapper")),
+                                    Condition = new System.Activities.InArgument<System.Boolean>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.Boolean>("__AlbeVio.GetEmailSignature__.CompilationFlags.EnableCurrentDirectoryWrapper")),
                                     Then = new System.Activities.Statements.Sequence
                                     {
                                         Activities = 
@@ -151,13 +151,13 @@ namespace AlbeVio
                                                 // finally blocks can put it back. This must run
                                                 // before the next Assign overwrites it.
                                                 To = new System.Activities.OutArgument<System.String>(new System.Activities.Expressions.VariableReference<System.String>{ Variable = currentDirectory, DisplayName = "VariableReference<String>" }),
-                                                Value = new System.Activities.InArgument<System.String>((System.Activities.Activity<System.String>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("System.Environment.CurrentDirectory")),
+                                                Value = new System.Activities.InArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("System.Environment.CurrentDirectory")),
                                                 DisplayName = "Assign"
                                             },
                                             new System.Activities.Statements.Assign
                                             {
                                                 To = new System.Activities.OutArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicReference<System.String>("System.Environment.CurrentDirectory"){ DisplayName = "VisualBasicReference<String>" }),
-                                                Value = new System.Activities.InArgument<System.String>((System.Activities.Activity<System.String>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("System.IO.Path.Combine(new System.IO.FileInfo(System.Type.GetType(\"AlbeVio.GetEmailSignature, AlbeVio\").Assembly.Location).Directory.FullName, \"..\\..\\content\".Replace(\"\\\"C, System.IO.Path.DirectorySeparatorChar))")),
+                                                Value = new System.Activities.InArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("System.IO.Path.Combine(new System.IO.FileInfo(System.Type.GetType(\"AlbeVio.GetEmailSignature, AlbeVio\").Assembly.Location).Directory.FullName, \"..\\..\\content\".Replace(\"\\\"C, System.IO.Path.DirectorySeparatorChar))")),
                                                 DisplayName = "Assign"
                                             }
                                         },
@@ -250,7 +250,7 @@ namespace AlbeVio
                                                     DisplayName = "Literal<Boolean>"
                                                 }
                                             },
-                                            Path = new System.Activities.InArgument<System.String>((System.Activities.Activity<System.String>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("Directory")),
+                                            Path = new System.Activities.InArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("Directory")),
                                             ResourceFile = null,
                                             DisplayName = "Delete"
                                         }, "Delete_1"),
@@ -258,20 +258,20 @@ namespace AlbeVio
                                         {
                                             ContinueOnError = null,
                                             DisplayName = "Create Folder",
-                                            Path = new System.Activities.InArgument<System.String>((System.Activities.Activity<System.String>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("Directory")),
+                                            Path = new System.Activities.InArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("Directory")),
                                             Output = null
                                         }, "CreateDirectory_1"),
                                         (System.Activities.Activity)Init(new System.Activities.Statements.Assign
                                         {
                                             To = new System.Activities.OutArgument<System.Collections.Generic.List<System.String>>(new Microsoft.VisualBasic.Activities.VisualBasicReference<System.Collections.Generic.List<System.String>>("ImageAttachments"){ DisplayName = "VisualBasicReference<List<String>>" }),
-                                            Value = new System.Activities.InArgument<System.Collections.Generic.List<System.String>>((System.Activities.Activity<System.Collections.Generic.List<System.String>>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.Collections.Generic.List<System.String>>("New List(of string)")),
+                                            Value = new System.Activities.InArgument<System.Collections.Generic.List<System.String>>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.Collections.Generic.List<System.String>>("New List(of string)")),
                                             DisplayName = "Assign"
                                         }, "Assign_1"),
                                         (System.Activities.Activity)Init(new UiPath.Core.Activities.ForEach<UiPath.Core.Activities.Storage.StorageFileInfo>
                                         {
                                             CurrentIndex = null,
                                             DisplayName = "For Each",
-                                            Values = new System.Activities.InArgument<System.Collections.IEnumerable>((System.Activities.Activity<System.Collections.IEnumerable>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.Collections.IEnumerable>("SignatureFiles")),
+                                            Values = new System.Activities.InArgument<System.Collections.IEnumerable>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.Collections.IEnumerable>("SignatureFiles")),
                                             Body = new System.Activities.ActivityAction<UiPath.Core.Activities.Storage.StorageFileInfo>
                                             {
                                                 Argument = new System.Activities.DelegateInArgument<UiPath.Core.Activities.Storage.StorageFileInfo>
@@ -297,34 +297,34 @@ namespace AlbeVio
                                                         (System.Activities.Activity)Init(new System.Activities.Statements.Assign
                                                         {
                                                             To = new System.Activities.OutArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicReference<System.String>("Filepath"){ DisplayName = "VisualBasicReference<String>" }),
-                                                            Value = new System.Activities.InArgument<System.String>((System.Activities.Activity<System.String>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("Path.Combine(Directory, item.FileFullPath)")),
+                                                            Value = new System.Activities.InArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("Path.Combine(Directory, item.FileFullPath)")),
                                                             DisplayName = "Assign"
                                                         }, "Assign_4"),
                                                         (System.Activities.Activity)Init(new UiPath.Core.Activities.Storage.DownloadStorageFile
                                                         {
                                                             TimeoutMS = null,
-                                                            Destination = new System.Activities.InArgument<System.String>((System.Activities.Activity<System.String>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("Filepath")),
+                                                            Destination = new System.Activities.InArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("Filepath")),
                                                             DisplayName = "Download Storage File",
-                                                            Path = new System.Activities.InArgument<System.String>((System.Activities.Activity<System.String>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("item.FileFullPath")),
-                                                            StorageBucketName = new System.Activities.InArgument<System.String>((System.Activities.Activity<System.String>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("item.StorageContainerName")),
+                                                            Path = new System.Activities.InArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("item.FileFullPath")),
+                                                            StorageBucketName = new System.Activities.InArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("item.StorageContainerName")),
                                                             ContinueOnError = null,
                                                             FolderPath = null,
                                                             Result = null
                                                         }, "DownloadStorageFile_1"),
                                                         (System.Activities.Activity)Init(new System.Activities.Statements.If
                                                         {
-                                                            Condition = new System.Activities.InArgument<System.Boolean>((System.Activities.Activity<System.Boolean>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.Boolean>("path.GetExtension(item.FileFullPath).ToLowerInvariant = \".html\"")),
+                                                            Condition = new System.Activities.InArgument<System.Boolean>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.Boolean>("path.GetExtension(item.FileFullPath).ToLowerInvariant = \".html\"")),
                                                             Then = (System.Activities.Activity)Init(new System.Activities.Statements.Assign
                                                             {
                                                                 To = new System.Activities.OutArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicReference<System.String>("HtmlPath"){ DisplayName = "VisualBasicReference<String>" }),
-                                                                Value = new System.Activities.InArgument<System.String>((System.Activities.Activity<System.String>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("Filepath")),
+                                                                Value = new System.Activities.InArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("Filepath")),
                                                                 DisplayName = "Assign"
                                                             }, "Assign_2"),
                                                             Else = (System.Activities.Activity)Init(new System.Activities.Statements.AddToCollection<System.String>
                                                             {
-                                                                Collection = new System.Activities.InArgument<System.Collections.Generic.ICollection<System.String>>((System.Activities.Activity<System.Collections.Generic.ICollection<System.String>>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.Collections.Generic.ICollection<System.String>>("ImageAttachments")),
+                                                                Collection = new System.Activities.InArgument<System.Collections.Generic.ICollection<System.String>>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.Collections.Generic.ICollection<System.String>>("ImageAttachments")),
                                                                 DisplayName = "Add To Collection",
-                                                                Item = new System.Activities.InArgument<System.String>((System.Activities.Activity<System.String>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("Filepath"))
+                                                                Item = new System.Activities.InArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("Filepath"))
                                                             }, "AddToCollection`1_1"),
                                                             DisplayName = "If"
                                                         }, "If_1")
@@ -339,14 +339,14 @@ namespace AlbeVio
                                         (System.Activities.Activity)Init(new System.Activities.Statements.Assign
                                         {
                                             To = new System.Activities.OutArgument<System.Collections.Generic.List<System.String>>(new Microsoft.VisualBasic.Activities.VisualBasicReference<System.Collections.Generic.List<System.String>>("ImageAttachments"){ DisplayName = "VisualBasicReference<List<String>>" }),
-                                            Value = new System.Activities.InArgument<System.Collections.Generic.List<System.String>>((System.Activities.Activity<System.Collections.Generic.List<System.String>>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.Collections.Generic.List<System.String>>("ImageAttachments.Select(Function(f) Path.GetFullPath(f)).ToList")),
+                                            Value = new System.Activities.InArgument<System.Collections.Generic.List<System.String>>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.Collections.Generic.List<System.String>>("ImageAttachments.Select(Function(f) Path.GetFullPath(f)).ToList")),
                                             DisplayName = "Assign"
                                         }, "Assign_3"),
                                         (System.Activities.Activity)Init(new UiPath.Core.Activities.ReadTextFile
                                         {
                                             Content = new System.Activities.OutArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicReference<System.String>("out_AutoSigHtml"){ DisplayName = "VisualBasicReference<String>" }),
                                             DisplayName = "Read Text File",
-                                            FileName = new System.Activities.InArgument<System.String>((System.Activities.Activity<System.String>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("htmlPath")),
+                                            FileName = new System.Activities.InArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("htmlPath")),
                                             File = null,
                                             Encoding = null,
                                             ContinueOnError = null,
@@ -356,7 +356,7 @@ namespace AlbeVio
                                         {
                                             CurrentIndex = null,
                                             DisplayName = "For Each",
-                                            Values = new System.Activities.InArgument<System.Collections.IEnumerable>((System.Activities.Activity<System.Collections.IEnumerable>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.Collections.IEnumerable>("ImageAttachments")),
+                                            Values = new System.Activities.InArgument<System.Collections.IEnumerable>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.Collections.IEnumerable>("ImageAttachments")),
                                             Body = new System.Activities.ActivityAction<System.String>
                                             {
                                                 Argument = new System.Activities.DelegateInArgument<System.String>
@@ -386,19 +386,19 @@ namespace AlbeVio
                                                         (System.Activities.Activity)Init(new System.Activities.Statements.Assign
                                                         {
                                                             To = new System.Activities.OutArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicReference<System.String>("ImageBase64"){ DisplayName = "VisualBasicReference<String>" }),
-                                                            Value = new System.Activities.InArgument<System.String>((System.Activities.Activity<System.String>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("Convert.ToBase64String(File.ReadAllBytes(item))")),
+                                                            Value = new System.Activities.InArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("Convert.ToBase64String(File.ReadAllBytes(item))")),
                                                             DisplayName = "Assign"
                                                         }, "Assign_5"),
                                                         (System.Activities.Activity)Init(new System.Activities.Statements.Assign
                                                         {
                                                             To = new System.Activities.OutArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicReference<System.String>("NewSrc"){ DisplayName = "VisualBasicReference<String>" }),
-                                                            Value = new System.Activities.InArgument<System.String>((System.Activities.Activity<System.String>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("\"data:image/\"+Path.GetExtension(item).Substring(1)+\";base64, \"+ImageBase64")),
+                                                            Value = new System.Activities.InArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("\"data:image/\"+Path.GetExtension(item).Substring(1)+\";base64, \"+ImageBase64")),
                                                             DisplayName = "Assign"
                                                         }, "Assign_6"),
                                                         (System.Activities.Activity)Init(new System.Activities.Statements.Assign
                                                         {
                                                             To = new System.Activities.OutArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicReference<System.String>("out_AutoSigHtml"){ DisplayName = "VisualBasicReference<String>" }),
-                                                            Value = new System.Activities.InArgument<System.String>((System.Activities.Activity<System.String>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("System.Text.RegularExpressions.Regex.Replace(out_AutoSigHtml, \"(?<![\\w.-])\"+System.Text.RegularExpressions.Regex.Escape(Path.GetFileName(item)), NewSrc)")),
+                                                            Value = new System.Activities.InArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("System.Text.RegularExpressions.Regex.Replace(out_AutoSigHtml, \"(?<![\\w.-])\"+System.Text.RegularExpressions.Regex.Escape(Path.GetFileName(item)), NewSrc)")),
                                                             DisplayName = "Assign"
                                                         }, "Assign_7")
                                                     },
@@ -419,7 +419,7 @@ namespace AlbeVio
                                                     DisplayName = "Literal<Boolean>"
                                                 }
                                             },
-                                            Path = new System.Activities.InArgument<System.String>((System.Activities.Activity<System.String>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("Directory")),
+                                            Path = new System.Activities.InArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("Directory")),
                                             ResourceFile = null,
                                             DisplayName = "Delete"
                                         }, "Delete_2")
@@ -450,7 +450,7 @@ namespace AlbeVio
                                                 // Otherwise the process would stay in the content
                                                 // folder while the exception propagates to the
                                                 // caller.
-                                                Condition = new System.Activities.InArgument<System.Boolean>((System.Activities.Activity<System.Boolean>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.Boolean>("__AlbeVio.GetEmailSignature__.CompilationFlags.EnableCurrentDirectoryWrapper")),
+                                                Condition = new System.Activities.InArgument<System.Boolean>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.Boolean>("__AlbeVio.GetEmailSignature__.CompilationFlags.EnableCurrentDirectoryWrapper")),
                                                 Then = new System.Activities.Statements.Sequence
                                                 {
                                                     Activities = 
@@ -462,7 +462,7 @@ namespace AlbeVio
                                                             // run, this would assign the variable's default
                                                             // instead.
                                                             To = new System.Activities.OutArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicReference<System.String>("System.Environment.CurrentDirectory"){ DisplayName = "VisualBasicReference<String>" }),
-                                                            Value = new System.Activities.InArgument<System.String>((System.Activities.Activity<System.String>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("____currentDirectory____")),
+                                                            Value = new System.Activities.InArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("____currentDirectory____")),
                                                             DisplayName = "Assign"
                                                         }
                                                     },
@@ -484,7 +484,7 @@ namespace AlbeVio
                         },
                         Finally = new System.Activities.Statements.If
                         {
-                            Condition = new System.Activities.InArgument<System.Boolean>((System.Activities.Activity<System.Boolean>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.Boolean>("__AlbeVio.GetEmailSignature__.CompilationFlags.EnableCurrentDirectoryWrapper")),
+                            Condition = new System.Activities.InArgument<System.Boolean>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.Boolean>("__AlbeVio.GetEmailSignature__.CompilationFlags.EnableCurrentDirectoryWrapper")),
                             Then = new System.Activities.Statements.Sequence
                             {
                                 Activities = 
@@ -495,7 +495,7 @@ namespace AlbeVio
                                         // successful run, so later activities resolve relative
                                         // paths against the caller's original directory.
                                         To = new System.Activities.OutArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicReference<System.String>("System.Environment.CurrentDirectory"){ DisplayName = "VisualBasicReference<String>" }),
-                                        Value = new System.Activities.InArgument<System.String>((System.Activities.Activity<System.String>)new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("____currentDirectory____")),
+                                        Value = new System.Activities.InArgument<System.String>(new Microsoft.VisualBasic.Activities.VisualBasicValue<System.String>("____currentDirectory____")),
                                         DisplayName = "Assign"
                                     }
                                 },
