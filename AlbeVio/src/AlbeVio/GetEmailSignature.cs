@@ -104,7 +104,7 @@ namespace AlbeVio
         }
     
         /// <summary>
-        /// Builds a fresh activity tree on each call. The steps, in order, are:
+        /// Builds a fresh activity tree on each call.
         /// </summary>
         private System.Activities.Activity GetImplementation()
         {
